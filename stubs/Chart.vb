@@ -43,19 +43,25 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             For Each tick In Ticks(ax)
                 Dim p = toPoint(tick, ay.Minimum)
                 g.DrawLine(Pens.LightGray, p.X, plot.Top, p.X, plot.Bottom)
+                Dim text = tick.ToString(ax.LabelStyle.Format), labelFont = If(ax.LabelStyle.Font, Font)
+                Dim size = g.MeasureString(text, labelFont)
                 Dim state = g.Save()
                 g.TranslateTransform(p.X, plot.Bottom + 4)
                 g.RotateTransform(ax.LabelStyle.Angle)
-                Dim size = g.MeasureString(tick.ToString(ax.LabelStyle.Format), If(ax.LabelStyle.Font, Font))
-                g.DrawString(tick.ToString(ax.LabelStyle.Format), If(ax.LabelStyle.Font, Font), Brushes.Black,
-                             If(ax.LabelStyle.Angle < 0, -size.Width, -size.Width / 2), -size.Height / 2 + If(ax.LabelStyle.Angle < 0, 0, size.Height / 2))
+                ' A turned label ends at its tick; an upright one stands centred below it.
+                If ax.LabelStyle.Angle < 0 Then
+                    g.DrawString(text, labelFont, Brushes.Black, -size.Width, -size.Height / 2)
+                Else
+                    g.DrawString(text, labelFont, Brushes.Black, -size.Width / 2, 0)
+                End If
                 g.Restore(state)
             Next
             For Each tick In Ticks(ay)
                 Dim p = toPoint(ax.Minimum, tick)
                 g.DrawLine(Pens.LightGray, plot.Left, p.Y, plot.Right, p.Y)
-                Dim size = g.MeasureString(tick.ToString(ay.LabelStyle.Format), If(ay.LabelStyle.Font, Font))
-                g.DrawString(tick.ToString(ay.LabelStyle.Format), If(ay.LabelStyle.Font, Font), Brushes.Black, plot.Left - size.Width - 2, p.Y - size.Height / 2)
+                Dim text = tick.ToString(ay.LabelStyle.Format), labelFont = If(ay.LabelStyle.Font, Font)
+                Dim size = g.MeasureString(text, labelFont)
+                g.DrawString(text, labelFont, Brushes.Black, plot.Left - size.Width - 2, p.Y - size.Height / 2)
             Next
 
             g.SetClip(plot)
@@ -80,8 +86,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 End If
                 For i = 0 To points.Length - 1
                     If Not String.IsNullOrEmpty(s.Points(i).Label) Then
-                        Dim size = g.MeasureString(s.Points(i).Label, If(s.Font, Font))
-                        g.DrawString(s.Points(i).Label, If(s.Font, Font), Brushes.Black,
+                        Dim labelFont = If(s.Font, Font)
+                        Dim size = g.MeasureString(s.Points(i).Label, labelFont)
+                        g.DrawString(s.Points(i).Label, labelFont, Brushes.Black,
                                      Math.Min(points(i).X + s.MarkerSize, plot.Right - size.Width), points(i).Y - s.MarkerSize - size.Height)
                     End If
                 Next

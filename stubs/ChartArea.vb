@@ -42,7 +42,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Property
 
         Public Property IntervalType As DateTimeIntervalType
-        Public Property IsLabelAutoFit As Boolean = True
+        Public Property IsLabelAutoFit As Boolean
         Public Property TextOrientation As TextOrientation
         Public ReadOnly Property LabelStyle As New LabelStyle
 
