@@ -16,10 +16,10 @@ Public Class HelpBox
     End Sub
 
     ''' <summary>
-    ''' HelpText has TabIndex 0, so it takes focus when the dialog opens; moving the caret to the
-    ''' end each time keeps the text from showing selected.
+    ''' HelpText has TabIndex 0, so it takes focus when the dialog opens; clearing the selection
+    ''' each time keeps the text from showing selected and leaves the caret where the reader was.
     ''' </summary>
     Private Sub HelpText_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpText.GotFocus
-        HelpText.SelectionStart = HelpText.Text.Length
+        HelpText.Select(HelpText.SelectionStart, 0)
     End Sub
 End Class

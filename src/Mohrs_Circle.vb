@@ -1,7 +1,9 @@
 Public Class Mohrs_Circle
+    ' The tensor of the last calculation, so calc_invariant can tell a changed tensor from a repeated one.
+    Private last_sig_x, last_sig_y, last_sig_xy As Double
 
     Private Sub sig_x_leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles sig_x.Leave
-        If IsNumeric(sig_x.Text) = False And sig_x.Text <> "" Then
+        If IsNumeric(sig_x.Text) = False And sig_x.Text <> "" Or InStr(sig_x.Text, ",") > 0 Then
             MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             sig_x.Focus()
         Else
@@ -21,7 +23,7 @@ Public Class Mohrs_Circle
         ' Enter runs the same check as Leave. Marking it handled stops the single-line TextBox
         ' from beeping.
         If e.KeyChar = Convert.ToChar(13) Then
-            If IsNumeric(sig_x.Text) = False And sig_x.Text <> "" Then
+            If IsNumeric(sig_x.Text) = False And sig_x.Text <> "" Or InStr(sig_x.Text, ",") > 0 Then
                 MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             Else
                 If sig_x.Text <> "" And sig_y.Text <> "" And sig_xy.Text <> "" Then
@@ -37,7 +39,7 @@ Public Class Mohrs_Circle
     End Sub
 
     Private Sub sig_y_leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles sig_y.Leave
-        If IsNumeric(sig_y.Text) = False And sig_y.Text <> "" Then
+        If IsNumeric(sig_y.Text) = False And sig_y.Text <> "" Or InStr(sig_y.Text, ",") > 0 Then
             MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             sig_y.Focus()
         Else
@@ -53,7 +55,7 @@ Public Class Mohrs_Circle
 
     Private Sub sig_y_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles sig_y.KeyPress
         If e.KeyChar = Convert.ToChar(13) Then
-            If IsNumeric(sig_y.Text) = False And sig_y.Text <> "" Then
+            If IsNumeric(sig_y.Text) = False And sig_y.Text <> "" Or InStr(sig_y.Text, ",") > 0 Then
                 MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             Else
                 If sig_x.Text <> "" And sig_y.Text <> "" And sig_xy.Text <> "" Then
@@ -69,7 +71,7 @@ Public Class Mohrs_Circle
     End Sub
 
     Private Sub sig_xy_leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles sig_xy.Leave
-        If IsNumeric(sig_xy.Text) = False And sig_xy.Text <> "" Then
+        If IsNumeric(sig_xy.Text) = False And sig_xy.Text <> "" Or InStr(sig_xy.Text, ",") > 0 Then
             MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             sig_xy.Focus()
         Else
@@ -85,7 +87,7 @@ Public Class Mohrs_Circle
 
     Private Sub sig_xy_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles sig_xy.KeyPress
         If e.KeyChar = Convert.ToChar(13) Then
-            If IsNumeric(sig_xy.Text) = False And sig_xy.Text <> "" Then
+            If IsNumeric(sig_xy.Text) = False And sig_xy.Text <> "" Or InStr(sig_xy.Text, ",") > 0 Then
                 MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             Else
                 If sig_x.Text <> "" And sig_y.Text <> "" And sig_xy.Text <> "" Then
@@ -101,10 +103,11 @@ Public Class Mohrs_Circle
     End Sub
 
     Private Sub theta_leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles theta.Leave
-        ' And binds tighter than Or, so this reads as (not numeric and not empty) or out of range.
+        ' And binds tighter than Or, so this reads as (not numeric and not empty) or a comma, where
+        ' Val would stop, or out of range.
         ' Empty text passes because Val gives 0. Refocusing keeps the user in the box until it is
         ' corrected.
-        If IsNumeric(theta.Text) = False And theta.Text <> "" Or Val(theta.Text) < -360 Or Val(theta.Text) > 360 Then
+        If IsNumeric(theta.Text) = False And theta.Text <> "" Or InStr(theta.Text, ",") > 0 Or Val(theta.Text) < -360 Or Val(theta.Text) > 360 Then
             MsgBox("Please enter a number between -360 and 360 degrees", MsgBoxStyle.Exclamation, "Check Theta Input")
             theta.Focus()
         Else
@@ -120,7 +123,7 @@ Public Class Mohrs_Circle
 
     Private Sub theta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles theta.KeyPress
         If e.KeyChar = Convert.ToChar(13) Then
-            If IsNumeric(theta.Text) = False And theta.Text <> "" Or Val(theta.Text) < -360 Or Val(theta.Text) > 360 Then
+            If IsNumeric(theta.Text) = False And theta.Text <> "" Or InStr(theta.Text, ",") > 0 Or Val(theta.Text) < -360 Or Val(theta.Text) > 360 Then
                 MsgBox("Please enter a number between -360 and 360 degrees", MsgBoxStyle.Exclamation, "Check Theta Input")
                 theta.Focus()
             Else
@@ -204,9 +207,12 @@ Public Class Mohrs_Circle
             Me.shear_angle.Text = Format(degrees(0.5 * Math.Atan(-(sigma_x - sigma_y) / (2 * sigma_xy))), "scientific")
         End If
 
-        'this logic will reset calculated "transformed" tensor values if the value of any principal or shear stress has changed
+        'this logic will reset calculated "transformed" tensor values if the tensor or the value of any principal or shear stress has changed
         'this will force inputing a new theta since the "stale" values are no longer valid
-        If Val(Me.max_prin.Text) <> sigma_max_prin Or Val(Me.min_prin.Text) <> sigma_min_prin Or Val(Me.max_shear.Text) <> sigma_max_shear Then
+        If Val(Me.max_prin.Text) <> sigma_max_prin Or Val(Me.min_prin.Text) <> sigma_min_prin Or Val(Me.max_shear.Text) <> sigma_max_shear Or sigma_x <> last_sig_x Or sigma_y <> last_sig_y Or sigma_xy <> last_sig_xy Then
+            last_sig_x = sigma_x
+            last_sig_y = sigma_y
+            last_sig_xy = sigma_xy
             Me.sig_x_trans.Text = ""
             Me.sig_y_trans.Text = ""
             Me.sig_xy_trans.Text = ""
@@ -304,10 +310,11 @@ Public Class Mohrs_Circle
         Chart1.ChartAreas(0).AxisY.LabelStyle.Format = "0.00E+00"
 
         'all these x and y settings are to keep a "Round" circle with the proper x,y intervals on tic marks
-        If Me.Zoom.Text = "Zoom In" Then
+        If Me.Zoom.Text = "Zoom In" Or tau_max = 0 Then
             ' The button shows the next action, so "Zoom In" means the full view centred on the
             ' origin. Both views give equal X and Y ranges and one shared tick interval. With max
-            ' 120.71 and min -20.71 this view spans ±144.85 with a step of 18.11.
+            ' 120.71 and min -20.71 this view spans ±144.85 with a step of 18.11. A zero radius
+            ' leaves nothing to frame, so a hydrostatic tensor takes this view even when zoomed in.
             Chart1.ChartAreas(0).AxisX.Maximum = (1.2) * Math.Max(Math.Abs(sigma_max_noround), Math.Abs(sigma_min_noround))
             Chart1.ChartAreas(0).AxisX.Minimum = -Chart1.ChartAreas(0).AxisX.Maximum
             Chart1.ChartAreas(0).AxisY.Maximum = Chart1.ChartAreas(0).AxisX.Maximum
@@ -317,8 +324,7 @@ Public Class Mohrs_Circle
             Chart1.ChartAreas(0).AxisY.Interval = int
         Else
             ' The zoomed view frames the circle alone. A centre of 50 and a radius of 70.71 give X
-            ' from -34.85 to 134.85, Y ±84.85 and a step of 10.61. A zero radius makes the range
-            ' empty, and Zoom_Click refuses to zoom in on that case.
+            ' from -34.85 to 134.85, Y ±84.85 and a step of 10.61.
             Chart1.ChartAreas(0).AxisX.Maximum = center_x + (1.2) * tau_max
             Chart1.ChartAreas(0).AxisX.Minimum = center_x - (1.2) * tau_max
             Chart1.ChartAreas(0).AxisY.Maximum = (1.2) * tau_max

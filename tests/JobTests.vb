@@ -75,6 +75,12 @@ Public Class JobTests
             form.Help.PerformClick()
             Using help = OpenForm(Of HelpBox)()
                 Assert.StartsWith("This tool will calculate and display Mohr's circle", help.HelpText.Text)
+                ' The text opens at its start, and focus coming back leaves the caret where it was.
+                Assert.Equal({0, 0}, {help.HelpText.SelectionStart, help.HelpText.SelectionLength})
+                help.HelpText.SelectionStart = 100
+                help.OKButton.Focus()
+                help.HelpText.Focus()
+                Assert.Equal({100, 0}, {help.HelpText.SelectionStart, help.HelpText.SelectionLength})
             End Using
         End Using
     End Sub
