@@ -39,7 +39,7 @@ Partial Class Mohrs_Circle
         Me.max_shear = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.min_prin = New System.Windows.Forms.TextBox()
-        Me.ds = New System.Windows.Forms.Label()
+        Me.min_prin_label = New System.Windows.Forms.Label()
         Me.max_prin = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
@@ -136,7 +136,7 @@ Partial Class Mohrs_Circle
         Me.GroupBox2.Controls.Add(Me.max_shear)
         Me.GroupBox2.Controls.Add(Me.Label4)
         Me.GroupBox2.Controls.Add(Me.min_prin)
-        Me.GroupBox2.Controls.Add(Me.ds)
+        Me.GroupBox2.Controls.Add(Me.min_prin_label)
         Me.GroupBox2.Controls.Add(Me.max_prin)
         Me.GroupBox2.Controls.Add(Me.Label6)
         Me.GroupBox2.Location = New System.Drawing.Point(51, 150)
@@ -209,14 +209,14 @@ Partial Class Mohrs_Circle
         Me.min_prin.TabIndex = 6
         Me.min_prin.TabStop = False
         '
-        'ds
+        'min_prin_label
         '
-        Me.ds.AutoSize = True
-        Me.ds.Location = New System.Drawing.Point(204, 26)
-        Me.ds.Name = "ds"
-        Me.ds.Size = New System.Drawing.Size(43, 13)
-        Me.ds.TabIndex = 7
-        Me.ds.Text = "min prin"
+        Me.min_prin_label.AutoSize = True
+        Me.min_prin_label.Location = New System.Drawing.Point(204, 26)
+        Me.min_prin_label.Name = "min_prin_label"
+        Me.min_prin_label.Size = New System.Drawing.Size(43, 13)
+        Me.min_prin_label.TabIndex = 7
+        Me.min_prin_label.Text = "min prin"
         '
         'max_prin
         '
@@ -430,7 +430,7 @@ Partial Class Mohrs_Circle
     Friend WithEvents max_shear As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents min_prin As System.Windows.Forms.TextBox
-    Friend WithEvents ds As System.Windows.Forms.Label
+    Friend WithEvents min_prin_label As System.Windows.Forms.Label
     Friend WithEvents max_prin As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox

@@ -271,7 +271,7 @@ Public Class Mohrs_Circle
     End Sub
 
     Public Sub plot_mohr_circle()
-        Dim eta_y, eta_x, eta_xy, sigma_max_noround, sigma_min_noround, tau_max, center_x, center_y, int As Double
+        Dim eta_y, eta_x, eta_xy, sigma_max_noround, sigma_min_noround, tau_max, center_x, center_y, interval As Double
         Dim circle_x(360), circle_y(360) As Double
         Dim axisx(), axisy() As Double
 
@@ -319,9 +319,9 @@ Public Class Mohrs_Circle
             Chart1.ChartAreas(0).AxisX.Minimum = -Chart1.ChartAreas(0).AxisX.Maximum
             Chart1.ChartAreas(0).AxisY.Maximum = Chart1.ChartAreas(0).AxisX.Maximum
             Chart1.ChartAreas(0).AxisY.Minimum = -Chart1.ChartAreas(0).AxisX.Maximum
-            int = Chart1.ChartAreas(0).AxisX.Maximum / 8
-            Chart1.ChartAreas(0).AxisX.Interval = int
-            Chart1.ChartAreas(0).AxisY.Interval = int
+            interval = Chart1.ChartAreas(0).AxisX.Maximum / 8
+            Chart1.ChartAreas(0).AxisX.Interval = interval
+            Chart1.ChartAreas(0).AxisY.Interval = interval
         Else
             ' The zoomed view frames the circle alone. A centre of 50 and a radius of 70.71 give X
             ' from -34.85 to 134.85, Y ±84.85 and a step of 10.61.
@@ -329,9 +329,9 @@ Public Class Mohrs_Circle
             Chart1.ChartAreas(0).AxisX.Minimum = center_x - (1.2) * tau_max
             Chart1.ChartAreas(0).AxisY.Maximum = (1.2) * tau_max
             Chart1.ChartAreas(0).AxisY.Minimum = -(1.2) * tau_max
-            int = (Chart1.ChartAreas(0).AxisX.Maximum - Chart1.ChartAreas(0).AxisX.Minimum) / 16
-            Chart1.ChartAreas(0).AxisX.Interval = int
-            Chart1.ChartAreas(0).AxisY.Interval = int
+            interval = (Chart1.ChartAreas(0).AxisX.Maximum - Chart1.ChartAreas(0).AxisX.Minimum) / 16
+            Chart1.ChartAreas(0).AxisX.Interval = interval
+            Chart1.ChartAreas(0).AxisY.Interval = interval
         End If
 
         'draw stress tensor tic marks and additional lines
@@ -477,7 +477,7 @@ Public Class Mohrs_Circle
 
     Private Sub Zoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zoom.Click
         Dim eta_y, eta_x, eta_xy, sigma_max, sigma_min, tau_max, center_x As Double
-        Dim int As Double
+        Dim interval As Double
 
         eta_x = Val(Me.sig_x.Text)
         eta_y = Val(Me.sig_y.Text)
@@ -496,9 +496,9 @@ Public Class Mohrs_Circle
                 Chart1.ChartAreas(0).AxisX.Minimum = -Chart1.ChartAreas(0).AxisX.Maximum
                 Chart1.ChartAreas(0).AxisY.Maximum = Chart1.ChartAreas(0).AxisX.Maximum
                 Chart1.ChartAreas(0).AxisY.Minimum = -Chart1.ChartAreas(0).AxisX.Maximum
-                int = Chart1.ChartAreas(0).AxisX.Maximum / 8
-                Chart1.ChartAreas(0).AxisX.Interval = int
-                Chart1.ChartAreas(0).AxisY.Interval = int
+                interval = Chart1.ChartAreas(0).AxisX.Maximum / 8
+                Chart1.ChartAreas(0).AxisX.Interval = interval
+                Chart1.ChartAreas(0).AxisY.Interval = interval
                 Me.Zoom.Text = "Zoom In"
             Else
                 MsgBox("Please enter complete stress tensor data at 0 degrees first", MsgBoxStyle.Exclamation, "Check Stress Input")
@@ -515,9 +515,9 @@ Public Class Mohrs_Circle
                     Chart1.ChartAreas(0).AxisX.Minimum = center_x - (1.2) * tau_max
                     Chart1.ChartAreas(0).AxisY.Maximum = (1.2) * tau_max
                     Chart1.ChartAreas(0).AxisY.Minimum = -(1.2) * tau_max
-                    int = (Chart1.ChartAreas(0).AxisX.Maximum - Chart1.ChartAreas(0).AxisX.Minimum) / 16
-                    Chart1.ChartAreas(0).AxisX.Interval = int
-                    Chart1.ChartAreas(0).AxisY.Interval = int
+                    interval = (Chart1.ChartAreas(0).AxisX.Maximum - Chart1.ChartAreas(0).AxisX.Minimum) / 16
+                    Chart1.ChartAreas(0).AxisX.Interval = interval
+                    Chart1.ChartAreas(0).AxisY.Interval = interval
                     Me.Zoom.Text = "Zoom Out"
 
                 Else
@@ -528,7 +528,7 @@ Public Class Mohrs_Circle
         End If
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles About.Click
+    Private Sub About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles About.Click
         AboutBox.Show()
     End Sub
 
