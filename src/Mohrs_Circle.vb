@@ -161,7 +161,7 @@ Public Class Mohrs_Circle
     End Sub
 
     Private Sub calc_invariant()
-        Dim sigma_max_prin, sigma_min_prin, sigma_x, sigma_y, sigma_xy, theta, sigma_max_shear As Double
+        Dim sigma_max_prin, sigma_min_prin, sigma_x, sigma_y, sigma_xy, sigma_max_shear As Double
 
         ' Keep the previously displayed results before they are overwritten, so the change check
         ' further down can compare against them.
@@ -173,7 +173,6 @@ Public Class Mohrs_Circle
         sigma_x = Val(Me.sig_x.Text)
         sigma_y = Val(Me.sig_y.Text)
         sigma_xy = Val(Me.sig_xy.Text)
-        theta = Val(Me.theta.Text)
 
         'take the input tensor and calculate maximum/minimum principal stresses and max shear stress at 0 
         'use Eqns 11.16-11.18 from Mechanical Behavior of Materials by Norman Dowling and display with "scientific" format [1.23E-4]
@@ -227,13 +226,11 @@ Public Class Mohrs_Circle
 
 
     Public Function degrees(ByVal radians As Double) As Double
-        degrees = (180 / Math.PI) * radians
-        Return degrees
+        Return (180 / Math.PI) * radians
     End Function
 
     Public Function radians(ByVal degrees As Double) As Double
-        radians = (Math.PI / 180) * degrees
-        Return radians
+        Return (Math.PI / 180) * degrees
     End Function
 
     Private Sub Mohrs_Circle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -357,8 +354,8 @@ Public Class Mohrs_Circle
         Chart1.Series(3).BorderDashStyle = DataVisualization.Charting.ChartDashStyle.Dash
         Chart1.Series(3).BorderWidth = 2
         Chart1.Series(3).XValueType = DataVisualization.Charting.ChartValueType.Double
-        Chart1.Series(3).Points(0).Label = Format(Val(Chart1.Series(3).Points(0).XValue), "scientific").ToString + " , " + Format(Val(Chart1.Series(3).Points(0).YValues(0)), "scientific").ToString
-        Chart1.Series(3).Points(1).Label = Format(Val(Chart1.Series(3).Points(1).XValue), "scientific").ToString + " , " + Format(Val(Chart1.Series(3).Points(1).YValues(0)), "scientific").ToString
+        Chart1.Series(3).Points(0).Label = Format(Chart1.Series(3).Points(0).XValue, "scientific") + " , " + Format(Chart1.Series(3).Points(0).YValues(0), "scientific")
+        Chart1.Series(3).Points(1).Label = Format(Chart1.Series(3).Points(1).XValue, "scientific") + " , " + Format(Chart1.Series(3).Points(1).YValues(0), "scientific")
 
         'add angle labels to lines
         Chart1.Series(3).MarkerColor = Color.Red
@@ -404,8 +401,8 @@ Public Class Mohrs_Circle
 
         'add angle labels to lines
         Chart1.Series(3).Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Chart1.Series(3).Points(0).Label = Format(Val(Chart1.Series(3).Points(0).XValue), "scientific").ToString + " , " + Format(Val(Chart1.Series(3).Points(0).YValues(0)), "scientific").ToString
-        Chart1.Series(3).Points(1).Label = Format(Val(Chart1.Series(3).Points(1).XValue), "scientific").ToString + " , " + Format(Val(Chart1.Series(3).Points(1).YValues(0)), "scientific").ToString
+        Chart1.Series(3).Points(0).Label = Format(Chart1.Series(3).Points(0).XValue, "scientific") + " , " + Format(Chart1.Series(3).Points(0).YValues(0), "scientific")
+        Chart1.Series(3).Points(1).Label = Format(Chart1.Series(3).Points(1).XValue, "scientific") + " , " + Format(Chart1.Series(3).Points(1).YValues(0), "scientific")
         Chart1.Series(3).Color = Color.Red
         Chart1.Series(3).BorderDashStyle = DataVisualization.Charting.ChartDashStyle.Dash
         Chart1.Series(3).BorderWidth = 2
