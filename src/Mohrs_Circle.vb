@@ -22,7 +22,7 @@ Public Class Mohrs_Circle
     Private Sub sig_x_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles sig_x.KeyPress
         ' Enter runs the same check as Leave. Marking it handled stops the single-line TextBox
         ' from beeping.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If IsNumeric(sig_x.Text) = False And sig_x.Text <> "" Or InStr(sig_x.Text, ",") > 0 Then
                 MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             Else
@@ -54,7 +54,7 @@ Public Class Mohrs_Circle
     End Sub
 
     Private Sub sig_y_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles sig_y.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If IsNumeric(sig_y.Text) = False And sig_y.Text <> "" Or InStr(sig_y.Text, ",") > 0 Then
                 MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             Else
@@ -86,7 +86,7 @@ Public Class Mohrs_Circle
     End Sub
 
     Private Sub sig_xy_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles sig_xy.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If IsNumeric(sig_xy.Text) = False And sig_xy.Text <> "" Or InStr(sig_xy.Text, ",") > 0 Then
                 MsgBox("Please enter numbers only", MsgBoxStyle.Exclamation, "Check Data")
             Else
@@ -122,7 +122,7 @@ Public Class Mohrs_Circle
     End Sub
 
     Private Sub theta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles theta.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If IsNumeric(theta.Text) = False And theta.Text <> "" Or InStr(theta.Text, ",") > 0 Or Val(theta.Text) < -360 Or Val(theta.Text) > 360 Then
                 MsgBox("Please enter a number between -360 and 360 degrees", MsgBoxStyle.Exclamation, "Check Theta Input")
                 theta.Focus()

@@ -18,7 +18,7 @@ Friend Module FormDriver
     Sub TypeAndEnter(ByVal box As TextBox, ByVal text As String)
         box.Focus()
         box.Text = text
-        GetType(Control).GetMethod("OnKeyPress", Members).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
+        GetType(Control).GetMethod("OnKeyPress", Members).Invoke(box, {New KeyPressEventArgs(ControlChars.Cr)})
     End Sub
 
     ''' <summary>Types the text into the box and moves the focus on, which raises its Leave.</summary>
